@@ -24,6 +24,7 @@ Public Class DordaVan
     End Sub
 
     Private Sub DordaVan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ResizeRedraw = True
         Hwidth = 50
         ' The designer already holds 100, so this assignment raises no ValueChanged; Hwidth must
         ' be set directly above.

@@ -73,6 +73,9 @@ Public Class DordaVanTests
                 Next
             Next
             Assert.True(label, "no Centreline label")
+            ' Shrinking the window redraws it whole, about its new centre.
+            bmp = DrawnAfter(form, Sub() form.Size = New Size(400, 300))
+            Assert.True(Red(form, bmp, 0, 10) AndAlso Red(form, bmp, 50, 85))
         End Using
     End Sub
 
