@@ -13,13 +13,13 @@ Public Class DordaVan
     Private Sub LuminanceNUD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LuminanceNUD.ValueChanged
         ' LuminanceNUD runs from 10 to 100, giving opacity 0.1 to 1.0, so the overlay never fades
         ' out entirely.
-        Me.Opacity = (Me.LuminanceNUD.Value) / 100
+        Me.Opacity = Me.LuminanceNUD.Value / 100
     End Sub
 
     Private Sub WidthNUD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WidthNUD.ValueChanged
         ' Decimal to Short rounds half to even, so an odd width loses half a pixel either way: 101
         ' gives 50, 103 gives 52. The 50 to 500 range keeps Hwidth between 25 and 250.
-        Hwidth = (Me.WidthNUD.Value) / 2
+        Hwidth = Me.WidthNUD.Value / 2
         Invalidate()
     End Sub
 
