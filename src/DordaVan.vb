@@ -71,10 +71,10 @@ Public Class DordaVan
         'Apex Tick Left
         e.Graphics.DrawLine(Pens.Red, -Hwidth - 50, 0, -Hwidth + 15, 0)
 
-        'Ten Pixel length ticks
-        e.Graphics.DrawLine(Pens.Red, Hwidth, -10, Hwidth + 5, -10)
         ' Ticks sit every 10 pixels along each guide and alternate sides: odd tens point outward,
         ' even tens point inward.
+        'Ten Pixel length ticks
+        e.Graphics.DrawLine(Pens.Red, Hwidth, -10, Hwidth + 5, -10)
         e.Graphics.DrawLine(Pens.Red, Hwidth, 10, Hwidth + 5, 10)
 
         e.Graphics.DrawLine(Pens.Red, -Hwidth, -10, -Hwidth - 5, -10)
